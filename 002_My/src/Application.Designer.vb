@@ -17,7 +17,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = New Global.System.Windows.Forms.Form()
+            Me.MainForm = New Global.System.Windows.Forms.Form() With {.Text = "Display settings", .Width = 480, .Height = 640}
             Me.MainForm.Controls.Add(New Global.System.Windows.Forms.PropertyGrid() With {.Dock = Global.System.Windows.Forms.DockStyle.Fill, .SelectedObject = My.Settings})
         End Sub
     End Class
